@@ -1125,10 +1125,10 @@ Public Class api
     ' only dedicated mode
     Public Declare Function ar_put_429_message Lib "CDEV_API.dll" (ByVal board As Short, ByVal channel As Short, ByVal data As Integer) As Short
     ''' <summary>
-    ''' numberWords is a Long, which is 64-bit in VB.NET. The frame words go in as Short here, while
-    ''' ar_get_573_frame returns its words and count as Integer.
+    ''' numberWords is a 32-bit Integer, as ar_get_573_frame's count is. The frame words go in as
+    ''' Short here, while ar_get_573_frame returns its words as Integer.
     ''' </summary>
-    Public Declare Function ar_put_573_frame Lib "CDEV_API.dll" (ByVal board As Short, ByVal numberWords As Long, ByRef transmitCount As Integer, ByRef arincData As Short) As Short
+    Public Declare Function ar_put_573_frame Lib "CDEV_API.dll" (ByVal board As Short, ByVal numberWords As Integer, ByRef transmitCount As Integer, ByRef arincData As Short) As Short
     ''' <summary>
     ''' ARINCData is a single Integer passed by reference. To send a block, pass the first element
     ''' of an array holding MaxWords words; ActualCount comes back through its own reference.
