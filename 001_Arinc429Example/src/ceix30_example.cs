@@ -28,7 +28,7 @@ namespace Arinc429Example
 
 				// Only a status of 1 counts as a successful load. Any other value skips
 				// configuration, run and stop, but the close below still runs.
-				if(status == 1)
+				if(status == api.ARS_NORMAL)
 				{
 					Console.WriteLine("CEI-x30 Board " + boardNumber + " initialization was successful.");
 
@@ -57,7 +57,7 @@ namespace Arinc429Example
 						status = api.ar_getnext_xt(boardNumber, channel, ref message, ref timeTag_structure);
 
 						//Display the result
-						if (status == 4)
+						if (status == api.ARS_GOTDATA)
 						{
 							// This line prints only when ar_getnext_xt returns 4. Any other status
 							// in that pass leaves message and the time tag from the previous pass,
