@@ -36,9 +36,9 @@ namespace Arinc429Example
 					api.ar_define_msg(boardNumber, 0, 50, 0, 0x1110101); //Define message at SAddr 0 with Sender Id 50
 					api.ar_define_msg(boardNumber, 1, 50, 0, 0x2220202); //Define message at SAddr 1 with Sender Id 50
 					// Both calls return a status into the same variable and neither is checked, so
-					// a rejected rate setting goes unnoticed and the loop still runs.
-					status = api.ar_set_device_config(boardNumber, 0, 5, 0); // Set xTalk Receive Rate to 5 ms
-					status = api.ar_set_device_config(boardNumber, 1, 5, 0); // Set xTalk Receive Rate to 5 ms
+					// a rejected mode setting goes unnoticed and the loop still runs.
+					status = api.ar_set_device_config(boardNumber, 0, api.ARU_RECV_MODE, api.ARU_BUFFERED); // Set receive mode to buffered
+					status = api.ar_set_device_config(boardNumber, 1, api.ARU_RECV_MODE, api.ARU_BUFFERED); // Set receive mode to buffered
 
 					//Run the board
 					status = api.ar_go(boardNumber);
