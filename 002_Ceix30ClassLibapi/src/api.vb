@@ -163,7 +163,7 @@ Public Class api
 
 #Region "CSDB #defines"
 
-    '  Only used for 7xx channel transmits.  CSDB applies to Tx onlyserviceType
+    '  Only used for 7xx channel transmits.  CSDB applies to Tx only.
     Public Const ARU_XMIT_CSDB As Integer = (0)
     Public Const ARU_XMIT_573_HBP As Integer = (1)
     Public Const ARU_XMIT_573_BPRZ As Integer = (2)
